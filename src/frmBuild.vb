@@ -263,7 +263,7 @@ L0:
     End Sub
 
     ''' <summary>
-    ''' Expiry is the executable's last write time plus iMonths. Returns 0 once that moment has
+    ''' Expiry is the executable's last write time plus iMonths. Returns -1 once that moment has
     ''' passed, 9999 when isGold is set, otherwise the whole days left.
     ''' </summary>
     Public Function Avenger(Optional ByVal iMonths As Int16 = 6) As Short
@@ -287,6 +287,7 @@ L0:
 
         'test for expired
         If Now > dt Then
+            xR = -1
         Else
             If isGold Then
                 xR = 9999

@@ -61,6 +61,22 @@ Public Class frmBuildTests
     End Sub
 
     <Fact>
+    Public Sub Expiry_BelowZeroDisablesElseDaysLeft()
+        Dim f As New frmBuild
+        f.Show()
+        Assert.True(f.Avenger(-1) < 0)
+        Dim expiry = File.GetLastWriteTime(Application.ExecutablePath).AddMonths(600)
+        Assert.InRange(f.Avenger(600), CInt(Int((expiry - Now).TotalDays)) - 1, CInt(Int((expiry - Now).TotalDays)) + 1)
+        Dim daysLeft = f.Avenger(6)
+        f.HobbleMe()
+        Assert.StartsWith("MsgBoard WARNING, in " & daysLeft & " days this code will expire.", CStr(f.Tag))
+        f.DisableMe()
+        Assert.False(f.btnShowHide.Enabled)
+        Assert.StartsWith("MsgBoard has EXPIRED", CStr(f.Tag))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Write_TypedTextShows()
         Dim f = Editor("")
         ' Each key reaches the editor as the character message that typing sends.
