@@ -75,24 +75,15 @@ Public Class frmBuild
     Private Sub RTF1_DragDrop(ByVal sender As Object, ByVal e As DragEventArgs) Handles RTF1.DragDrop
         On Error GoTo L0
 
-        Dim myLoc As Int16 = RTF1.SelectionStart
-        Dim xTmp As String
-        xTmp = RTF1.Text.Substring(myLoc)
-        ' Text is rebuilt around the caret with the dropped text inserted, and going through Text
-        ' drops the existing formatting.
-        RTF1.Text = RTF1.Text.Substring(0, myLoc)
-        RTF1.Text = RTF1.Text & e.Data.GetData(DataFormats.Text).ToString
-        RTF1.Text = RTF1.Text & xTmp
-
-
+        ' The dropped text is inserted once at the caret, and the existing formatting stays.
         RTF1.SelectedText = e.Data.GetData("System.String", True).ToString
         Exit Sub
 L0:
         MsgBox("DragDrop error, " & Err.Description)
     End Sub
     Private Sub RTF1_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles RTF1.DragEnter
-        ' Only file drops are accepted, and anything else shows the no-drop cursor.
-        If (e.Data.GetDataPresent(DataFormats.FileDrop)) Then
+        ' Dropped text is accepted, and anything else shows the no-drop cursor.
+        If (e.Data.GetDataPresent(DataFormats.Text)) Then
             e.Effect = DragDropEffects.Copy
         Else
             e.Effect = DragDropEffects.None

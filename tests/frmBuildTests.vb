@@ -273,6 +273,25 @@ Public Class frmBuildTests
     End Sub
 
     <Fact>
+    Public Sub DropText_AcceptedAndInsertedOnceKeepingFormatting()
+        Dim f = Editor()
+        f.RTF1.Select(6, 5)
+        f.RTF1.SelectionColor = Color.Red
+        f.RTF1.Select(6, 0)
+        Dim text As New DragEventArgs(New DataObject(DataFormats.Text, "XYZ"), 0, 5, 5, DragDropEffects.All, DragDropEffects.None)
+        Raise(f.RTF1, "OnDragEnter", text)
+        Assert.Equal(DragDropEffects.Copy, text.Effect)
+        Raise(f.RTF1, "OnDragDrop", text)
+        Assert.Equal("Hello XYZboard", f.RTF1.Text.Trim())
+        f.RTF1.Select(10, 1)
+        Assert.Equal(Color.Red.ToArgb(), f.RTF1.SelectionColor.ToArgb())
+        Dim fileOnly As New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {"a.rtf"}), 0, 5, 5, DragDropEffects.All, DragDropEffects.Copy)
+        Raise(f.RTF1, "OnDragEnter", fileOnly)
+        Assert.Equal(DragDropEffects.None, fileOnly.Effect)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Close_ClosesClone()
         Dim f = Editor()
         f.btnShowHide.PerformClick()
