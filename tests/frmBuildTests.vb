@@ -51,8 +51,7 @@ Public Class frmBuildTests
 
     <Fact>
     Public Sub Start_OpensWithTitleFromAvenger()
-        Dim f As New frmBuild
-        f.Show()
+        Dim f = Editor()
         Assert.True(f.Visible)
         Assert.Equal(CStr(f.Tag), f.Text)
         f.Avenger(600)
@@ -62,8 +61,7 @@ Public Class frmBuildTests
 
     <Fact>
     Public Sub Expiry_BelowZeroDisablesElseDaysLeft()
-        Dim f As New frmBuild
-        f.Show()
+        Dim f = Editor()
         Assert.True(f.Avenger(-1) < 0)
         Dim expiry = File.GetLastWriteTime(Application.ExecutablePath).AddMonths(600)
         Assert.InRange(f.Avenger(600), CInt(Int((expiry - Now).TotalDays)) - 1, CInt(Int((expiry - Now).TotalDays)) + 1)
