@@ -11,11 +11,9 @@ Public Class frmBuild
 
     Private Sub btnShowHide_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnShowHide.Click
         myFrmMsg.RTF2.ZoomFactor = Me.RTF1.ZoomFactor
-        Dim iTime As Integer
-        Dim intInHouse As Boolean = True
         ' The button caption doubles as the clone's shown or hidden state, so changing the caption
         ' strings changes this test.
-        If intInHouse = (btnShowHide.Text = "Show Clone") Then
+        If btnShowHide.Text = "Show Clone" Then
             btnShowHide.Text = "Hide Clone"
             'need to zero out
             myFrmMsg.RTF2.Clear()
@@ -37,12 +35,9 @@ Public Class frmBuild
             myFrmMsg.Height = RTF1.Height
             myFrmMsg.Opacity = Me.Opacity
             myFrmMsg.Show()
-            iTime = myFrmMsg.RTF2.ZoomFactor
-            iTime = RTF1.ZoomFactor
             ' The clone's zoom is assigned again after Show and after any paste so that it ends up
             ' equal to RTF1's.
             myFrmMsg.RTF2.ZoomFactor = Me.RTF1.ZoomFactor
-            iTime = myFrmMsg.RTF2.ZoomFactor
             Me.RTF1.Focus()
         Else
             btnShowHide.Text = "Show Clone"
