@@ -45,7 +45,7 @@ Public Class frmBuild
         End If
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmBuild_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'get expiration day if any
         iCodeDays = Avenger(6)
 
@@ -253,7 +253,7 @@ L0:
     ''' passed, 9999 when isGold is set, otherwise the whole days left.
     ''' </summary>
     Public Function Avenger(Optional ByVal iMonths As Int16 = 6) As Short
-        ' Tag carries the title text that Form1_Load copies into Text, so it is filled here before
+        ' Tag carries the title text that frmBuild_Load copies into Text, so it is filled here before
         ' HobbleMe or DisableMe may overwrite it.
         Me.Tag = "" 'set ver blank
         Dim dt As DateTime
