@@ -62,8 +62,6 @@ Public Class frmBuild
 
         Me.RTF1.AllowDrop = True
         lastBackColor = RTF1.BackColor
-        Dim xWH As Rectangle
-        xWH = Screen.GetBounds(xWH)
 
     End Sub
     'drag drop from app
