@@ -179,8 +179,7 @@ L0:
 
 
     Private Sub tsSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsSave.Click
-        Dim xDir As String = Environment.CurrentDirectory
-        sfd.InitialDirectory = xDir
+        sfd.InitialDirectory = Environment.CurrentDirectory
 
         If sfd.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' SaveFile without a stream type writes rich text.
@@ -189,16 +188,15 @@ L0:
     End Sub
 
     Private Sub tsOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsOpen.Click
-        Dim xDir As String = Environment.CurrentDirectory
-        ofd.InitialDirectory = xDir
+        ofd.InitialDirectory = Environment.CurrentDirectory
         If ofd.ShowDialog = Windows.Forms.DialogResult.OK Then
             'is it rtf?
-            Dim xRtf As String = ofd.FileName
-            Dim xLen As Int16 = xRtf.Length
+            Dim xFile As String = ofd.FileName
+            Dim xLen As Int16 = xFile.Length
             ' Mid from length minus 3 takes the last four characters, so "a.rtf" (length 5) starts
             ' at 2 and gives ".rtf". The check ignores case.
-            Dim xTmp As String = Mid(xRtf, xLen - 3, xLen)
-            If LCase(xTmp) = ".rtf" Then
+            Dim xExt As String = Mid(xFile, xLen - 3, xLen)
+            If LCase(xExt) = ".rtf" Then
                 RTF1.LoadFile(ofd.FileName, System.Windows.Forms.RichTextBoxStreamType.RichText)
             Else
                 RTF1.LoadFile(ofd.FileName, System.Windows.Forms.RichTextBoxStreamType.PlainText)
