@@ -1,5 +1,3 @@
-Imports System.ComponentModel
-
 Public Class frmBuild
     Dim isGold As Boolean
     Dim iCodeDays As Short
