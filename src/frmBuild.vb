@@ -234,12 +234,12 @@ L0:
     Private Sub tb_zoom_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb_zoom.Scroll
         ' The slider runs from -40 to 100 and is divided by 10. For example 25 gives 2.5, and -40
         ' gives -4, which is clamped to 0.1. Both 0 and 1 give 0.1.
-        Dim val As Decimal = CDec(tb_zoom.Value)
+        Dim val As Decimal = tb_zoom.Value
         If val = 0 Then val = 1
         val /= 10
         val = Math.Max(val, 0.1) ' Avoid negative values.
         val = Math.Min(val, 64)
-        RTF1.ZoomFactor = CSng(val)
+        RTF1.ZoomFactor = val
     End Sub
 
     ''' <summary>
